@@ -24,7 +24,7 @@ Public Class frmMember
 
         fillGrid(Database.SQL, intStartRec, intRecPerPage)
 
-        ReDim page(intTotalPage)
+        ReDim page(intTotalPage - 1)
         For i As Integer = 1 To intTotalPage
             page(i - 1) = i.ToString
         Next
@@ -100,7 +100,7 @@ Public Class frmMember
     Private Sub BindingNavigatorPositionItem_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BindingNavigatorPositionItem.KeyPress
         ' Chr(13) is the Enter key; other keys fall through to the text box.
         If e.KeyChar() = Chr(13) Then
-            intStartRec = CInt(BindingNavigatorPositionItem.Text) * intRecPerPage + 1
+            intStartRec = (CInt(BindingNavigatorPositionItem.Text) - 1) * intRecPerPage
             fillGrid(SQL, intStartRec, intRecPerPage)
         End If
     End Sub
@@ -135,7 +135,7 @@ Public Class frmMember
         intTotalPage = Math.Ceiling(intTotalRec / intRecPerPage)
         fillGrid(SQL, intStartRec, intRecPerPage)
 
-        ReDim page(intTotalPage)
+        ReDim page(intTotalPage - 1)
         For i As Integer = 1 To intTotalPage
             page(i - 1) = i.ToString
         Next
@@ -153,7 +153,7 @@ Public Class frmMember
         intTotalPage = Math.Ceiling(intTotalRec / intRecPerPage)
         fillGrid(SQL, intStartRec, intRecPerPage)
 
-        ReDim page(intTotalPage)
+        ReDim page(intTotalPage - 1)
         For i As Integer = 1 To intTotalPage
             page(i - 1) = i.ToString
         Next
