@@ -78,7 +78,7 @@ Public Class frmMember
     End Sub
 
     Private Sub BindingNavigatorMovePreviousItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorMovePreviousItem.Click
-        intStartRec = intStartRec - intRecPerPage
+        intStartRec = Math.Max(intStartRec - intRecPerPage, 0)
         fillGrid(SQL, intStartRec, intRecPerPage)
     End Sub
 
@@ -100,7 +100,8 @@ Public Class frmMember
     Private Sub BindingNavigatorPositionItem_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BindingNavigatorPositionItem.KeyPress
         ' Chr(13) is the Enter key; other keys fall through to the text box.
         If e.KeyChar() = Chr(13) Then
-            intStartRec = (CInt(BindingNavigatorPositionItem.Text) - 1) * intRecPerPage
+            BindingSource1.Position = Val(BindingNavigatorPositionItem.Text) - 1
+            intStartRec = BindingSource1.Position * intRecPerPage
             fillGrid(SQL, intStartRec, intRecPerPage)
         End If
     End Sub
@@ -130,7 +131,7 @@ Public Class frmMember
    
     Private Sub btnBindingReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBindingReset.Click
         intStartRec = 0
-        SQL = "SELECT member_no as 'No Member', cust_no as 'No Customer', cust_nama as 'Nama', cust_alamat as 'Alamat', cust_telprumah  as 'Telepon' FROM vu_customer WHERE member_no is NOT NULL"
+        SQL = "SELECT member_no as 'No Member', cust_no as 'No Customer', cust_nama as 'Nama', cust_alamat as 'Alamat', cust_telprumah  as 'Telepon' FROM vu_customer WHERE member_no is NOT NULL and cust_aktif = 'Aktif' "
         intTotalRec = Database.getTotalRec(SQL)
         intTotalPage = Math.Ceiling(intTotalRec / intRecPerPage)
         fillGrid(SQL, intStartRec, intRecPerPage)
@@ -167,6 +168,7 @@ Public Class frmMember
     End Sub
 
     Private Sub edit()
+        If dgvMember.CurrentRow Is Nothing Then Exit Sub
         ' Column 0 of the bound row is member_no ('No Member'); it is written to the main card
         ' form before this dialog closes.
         frmCardUtama.txtCardMember.Text = dgvMember.CurrentRow.DataBoundItem(0)
@@ -191,9 +193,9 @@ Public Class frmMember
         edit()
     End Sub
 
-    Private Sub dgvMember_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dgvMember.KeyPress
-        If e.KeyChar = Chr(13) Then
-            frmCardUtama.txtCardMember.Text = dgvMember.Rows(dgvMember.CurrentRow.Index - 1).DataBoundItem(0)
+    Private Sub dgvMember_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvMember.KeyDown
+        If e.KeyCode = Keys.Enter AndAlso dgvMember.CurrentRow IsNot Nothing Then
+            frmCardUtama.txtCardMember.Text = dgvMember.CurrentRow.DataBoundItem(0)
             Me.Close()
         End If
     End Sub

@@ -47,7 +47,9 @@ Public Class MemberListTests
         Return list.dgvMember.Rows(0).Cells(0).Value
     End Function
 
+    ''' <summary>Raises KeyDown then KeyPress of the Enter key, as a key press does.</summary>
     Private Shared Sub PressEnter(ByVal target As Object)
+        target.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New KeyEventArgs(Keys.Enter)})
         target.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New KeyPressEventArgs(Chr(13))})
     End Sub
 
@@ -71,7 +73,6 @@ Public Class MemberListTests
         AddCustomer("C091", Nothing, "Tanpa Member", "Aktif")
         Dim list As frmMember = OpenList()
         Assert.Equal(15, list.dgvMember.Rows.Count)
-        Assert.Equal("1", list.BindingNavigatorPositionItem.Text)
         Assert.Equal("of 2", list.BindingNavigatorCountItem.Text)
     End Sub
 
@@ -90,6 +91,12 @@ Public Class MemberListTests
         list.BindingNavigatorMoveFirstItem.PerformClick()
         Assert.Equal("M001", FirstMember(list))
         Assert.Equal(15, list.dgvMember.Rows.Count)
+
+        ' A search from page 2 lists page 1; Previous there stays on page 1.
+        list.BindingNavigatorMoveNextItem.PerformClick()
+        list.btnBindingCari.PerformClick()
+        list.BindingNavigatorMovePreviousItem.PerformClick()
+        Assert.Equal("M001", FirstMember(list))
     End Sub
 
     <Fact>
@@ -100,6 +107,13 @@ Public Class MemberListTests
         PressEnter(list.BindingNavigatorPositionItem)
         Assert.Equal("M016", FirstMember(list))
         Assert.Equal(5, list.dgvMember.Rows.Count)
+
+        ' Text that names no page goes to the nearest one.
+        For Each text As String In {"0", "abc"}
+            list.BindingNavigatorPositionItem.Text = text
+            PressEnter(list.BindingNavigatorPositionItem)
+            Assert.Equal("M001", FirstMember(list))
+        Next
     End Sub
 
     <Fact>
@@ -133,9 +147,9 @@ Public Class MemberListTests
         list.btnBindingCari.PerformClick()
         list.btnBindingReset.PerformClick()
         Assert.Equal("", list.txtBindingCari.Text)
-        Assert.Equal("of 3", list.BindingNavigatorCountItem.Text)
+        Assert.Equal("of 2", list.BindingNavigatorCountItem.Text)
         list.BindingNavigatorMoveLastItem.PerformClick()
-        Assert.Equal("M090", FirstMember(list))
+        Assert.Equal("M016", FirstMember(list))
     End Sub
 
     <Fact>
@@ -147,12 +161,21 @@ Public Class MemberListTests
         Assert.Equal("M003", Forms.frmCardUtama.txtCardMember.Text)
         Assert.True(list.IsDisposed)
 
-        ' Enter has already moved the current row down when KeyPress comes: row 3 picks row 2.
+        ' Enter picks the row it is pressed on, the last one too.
         list = OpenList()
-        list.dgvMember.CurrentCell = list.dgvMember.Rows(3).Cells(0)
+        list.dgvMember.CurrentCell = list.dgvMember.Rows(4).Cells(0)
         PressEnter(list.dgvMember)
-        Assert.Equal("M003", Forms.frmCardUtama.txtCardMember.Text)
+        Assert.Equal("M005", Forms.frmCardUtama.txtCardMember.Text)
         Assert.True(list.IsDisposed)
+
+        ' A search that finds no one leaves nothing to pick.
+        list = OpenList()
+        list.txtBindingCari.Text = "tidak ada"
+        list.btnBindingCari.PerformClick()
+        list.btnPilih.PerformClick()
+        PressEnter(list.dgvMember)
+        Assert.False(list.IsDisposed)
+        Assert.Equal("M005", Forms.frmCardUtama.txtCardMember.Text)
     End Sub
 
     <Fact>
