@@ -73,6 +73,7 @@ Public Class MemberListTests
         AddCustomer("C091", Nothing, "Tanpa Member", "Aktif")
         Dim list As frmMember = OpenList()
         Assert.Equal(15, list.dgvMember.Rows.Count)
+        Assert.Equal("1", list.BindingNavigatorPositionItem.Text)
         Assert.Equal("of 2", list.BindingNavigatorCountItem.Text)
     End Sub
 
