@@ -194,9 +194,8 @@ Public Class frmMember
     End Sub
 
     Private Sub dgvMember_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvMember.KeyDown
-        If e.KeyCode = Keys.Enter AndAlso dgvMember.CurrentRow IsNot Nothing Then
-            frmCardUtama.txtCardMember.Text = dgvMember.CurrentRow.DataBoundItem(0)
-            Me.Close()
+        If e.KeyCode = Keys.Enter Then
+            edit()
         End If
     End Sub
 End Class
