@@ -4,9 +4,7 @@ Public Class frmMember
     ''' size.
     ''' </summary>
     Private intStartRec, intRecPerPage, intTotalRec, intTotalPage As Integer
-    Private pSQL As String
     Private page() As String
-    Private i As Integer
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
@@ -38,10 +36,7 @@ Public Class frmMember
         ' Connect to MySQL
         Dim myAdapter As MySql.Data.MySqlClient.MySqlDataAdapter
         Dim MyDataset As DataTable
-        Dim cbAct As MySql.Data.MySqlClient.MySqlCommandBuilder
 
-
-        Dim tblMaster As New DataTable
         Try
             ' CloseDB in Finally runs on every path, including after an error; only MySqlException
             ' is reported, and other exceptions propagate after the close.
@@ -51,7 +46,6 @@ Public Class frmMember
 
             myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter(iSQL, Conn)
 
-            cbAct = New MySql.Data.MySqlClient.MySqlCommandBuilder(myAdapter) 'Menghandle Insert ke database
             ' Fill with a start record and a maximum count pages on the client: the full query
             ' still runs, rows before iStartRec are read and dropped, and at most intRecPerPage
             ' rows are kept.
