@@ -35,25 +35,25 @@ Public Class frmMember
     Public Sub fillGrid(ByVal iSQL As String, ByVal iStartRec As Integer, ByVal iMaxRec As Integer)
         ' Connect to MySQL
         Dim myAdapter As MySql.Data.MySqlClient.MySqlDataAdapter
-        Dim MyDataset As DataTable
+        Dim MyDataTable As DataTable
 
         Try
             ' CloseDB in Finally runs on every path, including after an error; only MySqlException
             ' is reported, and other exceptions propagate after the close.
             InitDB("")
 
-            MyDataset = New DataTable
+            MyDataTable = New DataTable
 
             myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter(iSQL, Conn)
 
             ' Fill with a start record and a maximum count pages on the client: the full query
             ' still runs, rows before iStartRec are read and dropped, and at most intRecPerPage
             ' rows are kept.
-            myAdapter.Fill(iStartRec, intRecPerPage, MyDataset)
+            myAdapter.Fill(iStartRec, intRecPerPage, MyDataTable)
 
             ' DataSource is set only after Fill succeeds, so on error the grid keeps its previous
             ' page.
-            Me.dgvMember.DataSource = MyDataset
+            Me.dgvMember.DataSource = MyDataTable
             Me.dgvMember.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
             Me.dgvMember.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
 
