@@ -92,8 +92,8 @@ Public Class frmMember
     End Sub
 
     Private Sub BindingNavigatorPositionItem_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BindingNavigatorPositionItem.KeyPress
-        ' Chr(13) is the Enter key; other keys fall through to the text box.
-        If e.KeyChar() = Chr(13) Then
+        ' Enter goes to the typed page; other keys fall through to the text box.
+        If e.KeyChar = ControlChars.Cr Then
             BindingSource1.Position = Val(BindingNavigatorPositionItem.Text) - 1
             intStartRec = BindingSource1.Position * intRecPerPage
             fillGrid(SQL, intStartRec, intRecPerPage)
@@ -101,7 +101,7 @@ Public Class frmMember
     End Sub
 
     Private Sub txtBindingCari_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBindingCari.KeyPress
-        If e.KeyChar() = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             intStartRec = 0
             ' EscapeString guards only the quote characters of the '...' literals; a % or _ typed
             ' by the user still acts as a LIKE wildcard.
