@@ -50,7 +50,7 @@ Public Class MemberListTests
     ''' <summary>Raises KeyDown then KeyPress of the Enter key, as a key press does.</summary>
     Private Shared Sub PressEnter(ByVal target As Object)
         target.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New KeyEventArgs(Keys.Enter)})
-        target.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New KeyPressEventArgs(Chr(13))})
+        target.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {New KeyPressEventArgs(ControlChars.Cr)})
     End Sub
 
     <Fact>
